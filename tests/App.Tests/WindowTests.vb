@@ -33,7 +33,7 @@ Public Class WindowTests
     <Fact>
     Public Sub StartShowsTitleAndIcon()
         Assert.Equal("MassMailer 1.0", f.Text)
-        Assert.Equal(32, f.Icon.Width)
+        Assert.Equal(My.Resources.mainico.Size, f.Icon.Size)
     End Sub
 
     <Fact>
