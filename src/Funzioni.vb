@@ -28,11 +28,8 @@ Module Funzioni
     End Sub
 
     Public Sub ExecErrorLog()
-        If IO.File.Exists(ErrorLogFile) Then
-            MessageBox.Show(IO.File.ReadAllText(ErrorLogFile), "Log Degli Errori", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        Else
-            MessageBox.Show("Nessun errore registrato.", "Log Degli Errori", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+        Dim sTesto As String = If(IO.File.Exists(ErrorLogFile), IO.File.ReadAllText(ErrorLogFile), "Nessun errore registrato.")
+        MessageBox.Show(sTesto, "Log Degli Errori", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 End Module
 End Namespace
