@@ -20,7 +20,7 @@ Public Class Form1
 
     ''' <summary>
     ''' Number of the message being sent, shown in Status. It starts at 1, and BG1_ProgressChanged
-    ''' advances it after each send, so three recipients show 1/3, then 2/3, then 3/3.
+    ''' advances it after each send but the last, so three recipients show 1/3, then 2/3, then 3/3.
     ''' </summary>
     Private part As Integer = 1
 
@@ -106,8 +106,10 @@ Public Class Form1
     ''' <summary>
     ''' Copies the form contents into fields, checks them, then starts the worker. Each check exits
     ''' before RunWorkerAsync, so nothing is sent if the recipient list, body or subject is empty.
+    ''' While the worker is still sending, a new press does nothing.
     ''' </summary>
     Private Sub PreparaInvio()
+        If BG1.IsBusy Then Exit Sub
         iDestinatari.Clear()
         iAllegati.Clear()
 
@@ -193,7 +195,7 @@ Public Class Form1
     ''' Runs on the UI thread, so it can update Status directly.
     ''' </summary>
     Private Sub BG1_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles BG1.ProgressChanged
-        part += 1
+        If part < iDestinatari.Count Then part += 1
         Status.Text = "Invio " & part & "/" & iDestinatari.Count
     End Sub
 
@@ -202,7 +204,12 @@ Public Class Form1
         part = 1
         PB1.Style = ProgressBarStyle.Blocks
         PB1.Value = 0
-        MessageBox.Show("Invio completato.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        If e.Error IsNot Nothing Then
+            Status.Text = e.Error.Message
+            MessageBox.Show(e.Error.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Else
+            MessageBox.Show("Invio completato.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End If
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -258,7 +265,9 @@ Public Class Form1
     End Sub
 
     Private Sub AggiungiUnIndirizzoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AggiungiUnIndirizzoToolStripMenuItem.Click
-        ListDestinatari.Items.Add(InputBox("Inserisci indirizzo email", Me.Text))
+        Dim iIndirizzo As String = InputBox("Inserisci indirizzo email", Me.Text)
+        If iIndirizzo.Length > 0 Then ListDestinatari.Items.Add(iIndirizzo)
+        GroupBox1.Text = "Destinatari (" & ListDestinatari.Items.Count & ")"
     End Sub
 End Class
 End Namespace

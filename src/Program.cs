@@ -34,7 +34,7 @@ namespace MassMailer
             {
                 curParam = args[i];
                 /*check for type of input param and set accordingly*/
-                switch (curParam[0])
+                switch (curParam.Length > 0 ? curParam[0] : '\0')
                 {
                     case 'd':
                         if (curParam.Length > 1)
@@ -185,6 +185,7 @@ namespace MassMailer
                 SmtpServer.Credentials = new System.Net.NetworkCredential(param.username, param.pass);
             }
             SmtpServer.Port = 587;
+            SmtpServer.EnableSsl = true;
 
             SmtpServer.Send(mail);
             return rval;
@@ -215,7 +216,7 @@ namespace MassMailer
             DirectoryInfo dir = new DirectoryInfo(AddressFileLocation);
             foreach (var file in dir.GetFiles())
             {
-                if (file.FullName != emailfile)
+                if (!string.Equals(file.FullName, Path.GetFullPath(emailfile), StringComparison.OrdinalIgnoreCase))
                 { AttachmentList.Add(file.FullName); }
             }
 

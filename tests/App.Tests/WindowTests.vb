@@ -97,6 +97,7 @@ Public Class WindowTests
         f.AllegatiList.Items.Add(New ListViewItem("nota.txt") With {.Tag = NewFile("nota.txt", "nota")})
         Answer(Sub(d) Press(d, "OK"))
         f.Button6.PerformClick()
+        f.Button6.PerformClick() ' pressed again while the first send is running: ignored
         WaitFor(Function() f.Status.Text.StartsWith("Invio di"))
         Assert.Equal("Invio di 2 email completato.", f.Status.Text)
         Dim lines As String() = IO.File.ReadAllLines(errorLog)

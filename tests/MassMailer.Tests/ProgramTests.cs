@@ -5,13 +5,21 @@ using System.Net.Sockets;
 using System.Threading;
 using Xunit;
 
-// Runs MassMailer.exe as a user does, against Debian's aiosmtpd on localhost:587, which stores
-// each message it receives as a file in mailbox/new.
+// Runs MassMailer.exe as a user does, against smtpserver.py on localhost:587, which requires
+// STARTTLS and stores each message it receives as a file in mailbox/new. Its certificate, made
+// here for localhost, is trusted by Mono in a settings folder of the test's own.
 public class ProgramTests : IDisposable
 {
     readonly string folder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName());
-    readonly string reports, list, mailbox;
+    readonly string reports, list, mailbox, settings;
     readonly Process server;
+
+    void Wait(string program, string arguments)
+    {
+        var info = new ProcessStartInfo(program, arguments) { UseShellExecute = false, RedirectStandardOutput = true, RedirectStandardError = true };
+        info.EnvironmentVariables["XDG_CONFIG_HOME"] = settings;
+        Process.Start(info).WaitForExit();
+    }
 
     public ProgramTests()
     {
@@ -19,8 +27,12 @@ public class ProgramTests : IDisposable
         list = Path.Combine(reports, "emaillist.csv");
         File.WriteAllText(list, "uno@example.com\ndue@example.com\n");
         mailbox = Path.Combine(folder, "mailbox");
+        settings = Path.Combine(folder, "settings");
+        Wait("openssl", "req -x509 -newkey rsa:2048 -nodes -days 1 -subj /CN=localhost -addext subjectAltName=DNS:localhost -keyout "
+            + folder + "/key.pem -out " + folder + "/cert.pem");
+        Wait("cert-sync", "--user " + folder + "/cert.pem");
         server = Process.Start(new ProcessStartInfo("/usr/bin/python3",
-            "-m aiosmtpd -n -l localhost:587 -c aiosmtpd.handlers.Mailbox " + mailbox) { UseShellExecute = false });
+            Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "smtpserver.py") + " " + folder + "/cert.pem " + folder + "/key.pem " + mailbox) { UseShellExecute = false });
         for (int i = 0; i < 100; i++)
         {
             try { new TcpClient("localhost", 587).Close(); break; }
@@ -35,7 +47,7 @@ public class ProgramTests : IDisposable
         Directory.Delete(folder, true);
     }
 
-    static string Run(params string[] args)
+    string Run(params string[] args)
     {
         var info = new ProcessStartInfo("mono", "MassMailer.exe " + string.Join(" ", args))
         {
@@ -44,6 +56,7 @@ public class ProgramTests : IDisposable
             WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory,
         };
         info.EnvironmentVariables["MONO_IOMAP"] = "all";
+        info.EnvironmentVariables["XDG_CONFIG_HOME"] = settings;
         using (var run = Process.Start(info))
         {
             string output = run.StandardOutput.ReadToEnd();
