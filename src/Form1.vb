@@ -82,6 +82,7 @@ Public Class Form1
             smtp.Credentials = New System.Net.NetworkCredential(My.Settings.username, My.Settings.password)
             smtp.Port = My.Settings.port
             smtp.Host = My.Settings.smtpserver
+            smtp.EnableSsl = My.Settings.SSL
             iMail = New System.Net.Mail.MailMessage
             Try
                 iMail.From = New System.Net.Mail.MailAddress(My.Settings.email, My.Settings.nome, System.Text.Encoding.UTF8)
