@@ -78,10 +78,10 @@ namespace MassMailer
             bool rval = true;
             string exeDir = "";
             string configFile = "";
-            DirectoryInfo attachmentDirrectory = new DirectoryInfo(param.AttachmentFilesLocation);
+            DirectoryInfo attachmentDirectory = new DirectoryInfo(param.AttachmentFilesLocation);
 
             /*Check that directory exists*/
-            if (!attachmentDirrectory.Exists)
+            if (!attachmentDirectory.Exists)
             {
                 rval = false;
                 Console.WriteLine("ERROR: attachment directory: " + param.AttachmentFilesLocation + " does not exist.");
@@ -209,11 +209,11 @@ namespace MassMailer
             return rval;
         }
 
-        static bool getAttachmentFileList(ref System.Collections.ArrayList AttachmentList, string AddressFileLocation, string emailfile)
+        static bool getAttachmentFileList(ref System.Collections.ArrayList AttachmentList, string AttachmentFilesLocation, string emailfile)
         {
             bool rval = true;
             // Get the files in the directory, leaving out the address file.
-            DirectoryInfo dir = new DirectoryInfo(AddressFileLocation);
+            DirectoryInfo dir = new DirectoryInfo(AttachmentFilesLocation);
             foreach (var file in dir.GetFiles())
             {
                 if (!string.Equals(file.FullName, Path.GetFullPath(emailfile), StringComparison.OrdinalIgnoreCase))
