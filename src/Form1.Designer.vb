@@ -30,7 +30,7 @@ Partial Class Form1
         Me.Button3 = New System.Windows.Forms.Button
         Me.Button2 = New System.Windows.Forms.Button
         Me.Button1 = New System.Windows.Forms.Button
-        Me.AddSenderMenuStrip = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.AddRecipientMenuStrip = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.AggiungiUnIndirizzoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.CaricaFileTXTunIndirizzoPerLineaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.GroupBox2 = New System.Windows.Forms.GroupBox
@@ -72,7 +72,7 @@ Partial Class Form1
         Me.EDITToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.Status = New System.Windows.Forms.Label
         Me.GroupBox1.SuspendLayout()
-        Me.AddSenderMenuStrip.SuspendLayout()
+        Me.AddRecipientMenuStrip.SuspendLayout()
         Me.GroupBox2.SuspendLayout()
         Me.GroupBox3.SuspendLayout()
         Me.MenuStrip1.SuspendLayout()
@@ -122,7 +122,7 @@ Partial Class Form1
         '
         'Button1
         '
-        Me.Button1.ContextMenuStrip = Me.AddSenderMenuStrip
+        Me.Button1.ContextMenuStrip = Me.AddRecipientMenuStrip
         Me.Button1.Image = My.Resources.Resources.add24
         Me.Button1.Location = New System.Drawing.Point(6, 428)
         Me.Button1.Name = "Button1"
@@ -131,11 +131,11 @@ Partial Class Form1
         Me.ToolTip1.SetToolTip(Me.Button1, "Apri File Destinatari")
         Me.Button1.UseVisualStyleBackColor = True
         '
-        'AddSenderMenuStrip
+        'AddRecipientMenuStrip
         '
-        Me.AddSenderMenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AggiungiUnIndirizzoToolStripMenuItem, Me.CaricaFileTXTunIndirizzoPerLineaToolStripMenuItem})
-        Me.AddSenderMenuStrip.Name = "ContextMenuStrip1"
-        Me.AddSenderMenuStrip.Size = New System.Drawing.Size(290, 48)
+        Me.AddRecipientMenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AggiungiUnIndirizzoToolStripMenuItem, Me.CaricaFileTXTunIndirizzoPerLineaToolStripMenuItem})
+        Me.AddRecipientMenuStrip.Name = "ContextMenuStrip1"
+        Me.AddRecipientMenuStrip.Size = New System.Drawing.Size(290, 48)
         '
         'AggiungiUnIndirizzoToolStripMenuItem
         '
@@ -479,7 +479,7 @@ Partial Class Form1
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "MassMailer"
         Me.GroupBox1.ResumeLayout(False)
-        Me.AddSenderMenuStrip.ResumeLayout(False)
+        Me.AddRecipientMenuStrip.ResumeLayout(False)
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox2.PerformLayout()
         Me.GroupBox3.ResumeLayout(False)
@@ -532,7 +532,7 @@ Partial Class Form1
     Friend WithEvents Status As System.Windows.Forms.Label
     Friend WithEvents LeggiLogDegliErroriToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents AddSenderMenuStrip As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents AddRecipientMenuStrip As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents AggiungiUnIndirizzoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CaricaFileTXTunIndirizzoPerLineaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 

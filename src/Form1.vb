@@ -25,7 +25,7 @@ Public Class Form1
     Private part As Integer = 1
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        AddSenderMenuStrip.Show(Button1, Button1.PointToClient(Cursor.Position))
+        AddRecipientMenuStrip.Show(Button1, Button1.PointToClient(Cursor.Position))
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -74,7 +74,7 @@ Public Class Form1
     End Sub
 
     Private Sub InviaPosta()
-        Dim iItem, iItem3 As Object
+        Dim iItem, iAllegato As Object
         Dim iMail As System.Net.Mail.MailMessage
         Dim smtp As System.Net.Mail.SmtpClient
         For Each iItem In ListDestinatari.Items
@@ -90,8 +90,8 @@ Public Class Form1
                 iMail.Subject = Me.OggettoText.Text
                 iMail.IsBodyHtml = True
                 iMail.Body = sRTF_To_HTML(Me.CorpoText.RichText)
-                For Each iItem3 In Me.AllegatiList.Items
-                    iMail.Attachments.Add(New System.Net.Mail.Attachment(iItem3.tag))
+                For Each iAllegato In Me.AllegatiList.Items
+                    iMail.Attachments.Add(New System.Net.Mail.Attachment(iAllegato.tag))
                 Next
                 smtp.Send(iMail)
             Catch ex As Exception
@@ -114,7 +114,7 @@ Public Class Form1
         iDestinatari.Clear()
         iAllegati.Clear()
 
-        Dim iItem, iItem3 As Object
+        Dim iItem, iAllegato As Object
 
         For Each iItem In ListDestinatari.Items
             iDestinatari.Add(iItem)
@@ -123,8 +123,8 @@ Public Class Form1
         iBody = sRTF_To_HTML(Me.CorpoText.RichText)
         iOggetto = Me.OggettoText.Text
 
-        For Each iItem3 In AllegatiList.Items
-            iAllegati.Add(iItem3)
+        For Each iAllegato In AllegatiList.Items
+            iAllegati.Add(iAllegato)
         Next
 
         If iDestinatari.Count < 1 Then
@@ -155,7 +155,7 @@ Public Class Form1
         Dim iResult As Boolean
         Dim iMail As Chilkat.Email
         Dim iItem As Object
-        Dim iItem3 As Object
+        Dim iAllegato As Object
 
         ' Uses a new MailMan and connection for each recipient, closed after the send. A failed
         ' delivery is only logged with its address and the loop moves on to the next recipient.
@@ -175,8 +175,8 @@ Public Class Form1
             iMail.From = My.Settings.nome & "<" & My.Settings.email & ">"
             ' The address is used as both the display name and the address.
             iMail.AddTo(iItem, iItem)
-            For Each iItem3 In iAllegati
-                iMail.AddFileAttachment(iItem3.tag)
+            For Each iAllegato In iAllegati
+                iMail.AddFileAttachment(iAllegato.tag)
             Next
 
             Dim success As Boolean
