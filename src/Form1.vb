@@ -243,14 +243,11 @@ Public Class Form1
     End Sub
 
     Private Sub LoadTXTFile()
-        Dim fileReader As String = ""
-
         OFD1.Filter = "File TXT|*.txt"
         OFD1.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.Desktop
         If OFD1.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
-        fileReader = OFD1.FileName
 
-        Dim sr As New StreamReader(fileReader)
+        Dim sr As New StreamReader(OFD1.FileName)
         Dim inputText As String = ""
         ' Reads until Peek returns -1 at the end of the file. Lines are trimmed and blank ones are
         ' skipped. Duplicate lines are all added, and each one gets its own mail.
